@@ -1,0 +1,6 @@
+''' <summary>
+''' Declares no members; it only reserves the name CreateLogin here.
+''' </summary>
+Public Module CreateLogin
+
+End Module

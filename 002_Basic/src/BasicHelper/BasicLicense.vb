@@ -1,0 +1,31 @@
+Namespace BasicHelper
+    Partial Public Class BasicLicense
+
+        ''' <summary>
+        ''' Main Method At the Start of the Program to check the License 
+        ''' </summary>
+        Public Async Function LicenseChecker() As Task(Of Boolean)
+            Try
+                Dim txt As String
+                ' Keep the stored name here, since LicenseName is overwritten below and
+                ' ConfirmLicense needs the original.
+                LocalLicenseName = LicenseName
+                txt = LicenseCode
+                Dim A As String = LicenseName
+                A = A.Replace(" ", "")
+                Dim R As String = ""
+                ' Spaces are dropped and the name is reversed with @ between letters, so "Ab c"
+                ' becomes "c@b@A".
+                For im As Integer = A.Length - 1 To 0 Step -1
+                    R &= A.Chars(im) & "@"
+                Next
+                LicenseName = FromKeyToReg(R.TrimEnd("@"c))
+                Return Await ConfirmLicense(txt, LocalLicenseName)
+            Catch : Return False
+            End Try
+
+        End Function
+
+
+    End Class
+End Namespace
