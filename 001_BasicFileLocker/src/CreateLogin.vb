@@ -1,6 +1,9 @@
 ''' <summary>
-''' Declares no members; it only reserves the name CreateLogin here.
+''' The outcome of a sign-in, which BasicTask.LoginTask hands back.
 ''' </summary>
 Public Module CreateLogin
-
+    Public Enum Loginstatus
+        Failed
+        Success
+    End Enum
 End Module

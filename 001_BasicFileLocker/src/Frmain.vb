@@ -18,6 +18,12 @@ Public Class Frmain
     Private Async Sub Frmain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
         Await Login()
+        BasicTask.BasicRun()
+        BasicTask.BasicLoad()
+        Await BasicTask.Initialization(Handle)
+        panalX = BasicTab.Left
+        panalX2 = Panel1.Left
+        SlidePanels()
 
     End Sub
     Public Async Function Login() As Task
@@ -161,7 +167,7 @@ Public Class Frmain
 
     Private Async Sub BtnConfirm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnConfirm.Click
 
-        If Not BasicTask.CheckMailadress(Txtmail.Text) Then
+        If Not BasicTask.BasicMail.CheckMail(Txtmail.Text) Then
             MessageBox.Show("Your email address is not a well-formed email address", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If

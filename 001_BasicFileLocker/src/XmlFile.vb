@@ -6,6 +6,10 @@ Imports System.Drawing
 Imports System.Net
 Imports System.Reflection
 Module XmlFile
+    ''' <summary>
+    ''' Windows accepts mixed slashes and ignores case, so this points into DataFolder.
+    ''' </summary>
+    Public Cfilepath As String = Application.StartupPath & "/Data/Basicsmtpconfig.Xml"
     Private Structure SHFILEINFO
         Public hIcon As IntPtr
         Public iIcon As Integer
@@ -168,6 +172,18 @@ Module XmlFile
             End If
         Next
         Return ""
+    End Function
+    ''' <summary>
+    ''' The number of locked files in the list.
+    ''' </summary>
+    Public Function CountEntry() As Integer
+        Return Basic.CheckXmlcontent()
+    End Function
+    ''' <summary>
+    ''' Whether the file, plain or locked, is already in the list.
+    ''' </summary>
+    Public Function CheckExistence(ByVal File_ As String) As Boolean
+        Return File.Exists(XmlDataFile) AndAlso GetInfofromxml(Path.ChangeExtension(File_, ".BFK"), "FilePath") <> ""
     End Function
     Public Function CheckFileList(xmlfile As String) As Boolean
         If Not File.Exists(xmlfile) Then Return False

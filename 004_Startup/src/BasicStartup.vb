@@ -188,6 +188,13 @@ Check1:
 
     End Function
 
+    ''' <summary>
+    ''' Runs the function on the thread pool and hands its task back.
+    ''' </summary>
+    Public Function StartTask(Of T)(ByVal work As Func(Of T)) As Task(Of T)
+        Return Task.Run(work)
+    End Function
+
     Public Async Function StartWithArguments(ByVal FilePath As String, ByVal arguments As String, ByVal admin As Boolean) As Task
 
         Dim mProc As Task = Task.Run(Sub()

@@ -1,5 +1,29 @@
+Imports System.Runtime.InteropServices
+
 Namespace BasicHelper
     Partial Public Class BasicLicense
+
+        <DllImport("kernel32.dll", EntryPoint:="ExitProcess")>
+        Private Shared Sub ExitProcess(ByVal uExitCode As IntPtr)
+        End Sub
+
+        ''' <summary>
+        ''' The exit code that ExitProcess hands on when a cracked copy ends this process.
+        ''' </summary>
+        Private ReadOnly ProcessHwd_ As IntPtr = IntPtr.Zero
+        Private ReadOnly keyName As String = "SOFTWARE\Microsoft\BasicFileLocker"
+        Private LocalLicenseName As String
+        Public Property LicenseName As String
+        Public Property LicenseCode As String
+        Public Property IsMax As Boolean
+        Public Property IsCracked As Boolean
+
+        ''' <summary>
+        ''' Puts a value in the form the registry keeps (PwdCrypter's encoding).
+        ''' </summary>
+        Private Function FromKeyToReg(ByVal value As String) As String
+            Return PwdCrypter.CryptPwd(value)
+        End Function
 
         ''' <summary>
         ''' Main Method At the Start of the Program to check the License 

@@ -7,7 +7,7 @@ Namespace BasicHelper
         Public Async Function LoadLicense() As Task(Of List(Of String))
             Dim KeyChecker As New List(Of String)
             Dim x As Integer = Basic.CheckXmlcontent()
-            Dim crypt As New BasicCrypt
+            Dim crypt As New PwdCrypter
             Dim keyTrue As Boolean
             Dim key As String
             Dim keyvalue As String
@@ -23,9 +23,7 @@ Namespace BasicHelper
                     LocalLicenseName = PwdCrypter.CryptPwd(key)
                     LicenseName = PwdCrypter.CryptPwd(key)
                     LicenseCode = PwdCrypter.CryptPwd(keyvalue)
-                    Licensechecker = True
-
-                    keyTrue = Await LicenseRun()
+                    keyTrue = Await LicenseChecker()
                     If keyTrue = True Then
                         KeyChecker.Add(LocalLicenseName)
                         KeyChecker.Add(LicenseCode)

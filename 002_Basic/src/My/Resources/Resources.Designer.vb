@@ -43,5 +43,11 @@ Namespace My.Resources
                 resourceCulture = value
             End Set
         End Property
+
+        Friend ReadOnly Property favicon() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("favicon", resourceCulture), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -1,6 +1,6 @@
 Imports System.Runtime.InteropServices
 
-Class BasicControl
+Public Class BasicControl
     Inherits ThemeControl152
 
     <DllImport("kernel32.dll", EntryPoint:="ExitProcess")>

@@ -1,4 +1,4 @@
-Enum MouseState As Byte
+Public Enum MouseState As Byte
     None = 0
     Over = 1
     Down = 2

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 
 <DefaultEvent("CheckedChanged")> _
-Class BasicCheckBox
+Public Class BasicCheckBox
     Inherits ThemeControl152
 
     ''' <summary>

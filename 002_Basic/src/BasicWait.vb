@@ -2,7 +2,7 @@
 ''' Five 16 px dots at a 20 px pitch, one of them highlighted. The highlight moves one place per
 ''' timer tick.
 ''' </summary>
-Class BasicWait
+Public Class BasicWait
     Inherits Control
 
     Private WithEvents Tmr As Timer
@@ -48,6 +48,21 @@ Class BasicWait
         End If
         Tmr.Enabled = bl
         Invalidate()
+    End Sub
+
+    Public Sub Start()
+        srtx(True, 0)
+    End Sub
+
+    Public Sub [Stop]()
+        clearBuffer()
+    End Sub
+
+    ''' <summary>
+    ''' Stops the dots and puts the highlight back on the first one.
+    ''' </summary>
+    Public Sub clearBuffer()
+        srtx(False, 0)
     End Sub
 
     Public Sub New()

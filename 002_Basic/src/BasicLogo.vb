@@ -1,4 +1,4 @@
-Class BasicLogo
+Public Class BasicLogo
     Inherits Control
 
     Public Overrides Property Font As Font

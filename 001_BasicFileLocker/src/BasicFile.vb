@@ -1,0 +1,38 @@
+Imports System.IO
+Imports Basic.BasicHelper
+
+''' <summary>
+''' Locks a whole file with a password into a .BFK beside it, and unlocks it back.
+''' </summary>
+Module BasicFile
+
+    ''' <summary>
+    ''' Encrypts the file into name.BFK, removes the plain file and records the entry in the list.
+    ''' </summary>
+    Public Sub protectWhole_File(ByVal filePath As String, ByVal password As String)
+        Dim lockedPath As String = Path.ChangeExtension(filePath, ".BFK")
+        Dim iconData As String = XmlFile.ImageToBase64(Icon.ExtractAssociatedIcon(filePath).ToBitmap())
+        File.WriteAllBytes(lockedPath, AeadAes.EncryptBytes(File.ReadAllBytes(filePath), password))
+        File.Delete(filePath)
+        XmlFile.AddEntry(lockedPath, iconData, PwdCrypter.CryptPwd(password), Path.GetExtension(filePath))
+    End Sub
+
+    ''' <summary>
+    ''' Decrypts the .BFK back to its original name and extension, removes it and its entry, and
+    ''' returns the path of the plain file; Nothing for a wrong password or a damaged file.
+    ''' </summary>
+    Public Function unpotectWhole_file(ByVal lockedPath As String, ByVal password As String) As String
+        Try
+            Dim plain As Byte() = AeadAes.DecryptBytes(File.ReadAllBytes(lockedPath), password)
+            If plain Is Nothing Then Return Nothing
+            Dim filePath As String = Path.ChangeExtension(lockedPath, XmlFile.GetInfofromxml(lockedPath, "Extension"))
+            File.WriteAllBytes(filePath, plain)
+            File.Delete(lockedPath)
+            XmlFile.RemoveEntry(lockedPath)
+            Return filePath
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+End Module
