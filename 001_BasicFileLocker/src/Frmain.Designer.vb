@@ -360,7 +360,7 @@ Partial Class Frmain
         Me.BasicTheme1.Name = "BasicTheme1"
         Me.BasicTheme1.NoRounding = False
         Me.BasicTheme1.Sizable = True
-        Me.BasicTheme1.Size = New System.Drawing.Size(15, 19)
+        Me.BasicTheme1.Size = New System.Drawing.Size(368, 447)
         Me.BasicTheme1.SmartBounds = True
         Me.BasicTheme1.TabIndex = 0
         Me.BasicTheme1.Text = "Basic File Locker"
@@ -1356,7 +1356,7 @@ Partial Class Frmain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(15, 19)
+        Me.ClientSize = New System.Drawing.Size(368, 447)
         Me.Controls.Add(Me.BasicTheme1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

@@ -67,6 +67,7 @@ Public Class BasicWait
 
     Public Sub New()
         MyBase.New()
+        SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         Tmr = New Timer
 
         recX = New List(Of Rectangle)
