@@ -51,80 +51,6 @@ Friend Class BloomList
 End Class
 
 ''' <summary>
-''' Base of a themed container (the window frame): hosts child controls and drags its form when Movable.
-''' </summary>
-Public MustInherit Class ThemeContainer152
-    Inherits ContainerControl
-
-    Private ReadOnly Palette As New BloomList
-    Private DragStart As Point
-    Protected G As Graphics
-
-    Public Property Image As Image
-    Public Property Movable As Boolean = True
-    Public Property Sizable As Boolean = True
-    Public Property SmartBounds As Boolean = True
-    Public Property NoRounding As Boolean
-    Public Property BorderStyle As FormBorderStyle = FormBorderStyle.None
-    Public Property TransparencyKey As Color = Color.Fuchsia
-
-    Public Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
-    End Sub
-
-    Public Property Colors As Bloom()
-        Get
-            Return Palette.Colors
-        End Get
-        Set(ByVal value As Bloom())
-            Palette.Colors = value
-            ColorHook()
-            Invalidate()
-        End Set
-    End Property
-
-    Public Property Customization As String
-        Get
-            Return Palette.Customization
-        End Get
-        Set(ByVal value As String)
-            Palette.Customization = value
-            ColorHook()
-            Invalidate()
-        End Set
-    End Property
-
-    Protected Function GetColor(ByVal name As String) As Color
-        Return Palette.GetColor(name)
-    End Function
-
-    Protected Sub SetColor(ByVal name As String, ByVal value As Color)
-        Palette.SetColor(name, value)
-        ColorHook()
-    End Sub
-
-    Protected MustOverride Sub ColorHook()
-    Protected MustOverride Sub PaintHook()
-
-    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        G = e.Graphics
-        PaintHook()
-    End Sub
-
-    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-        DragStart = e.Location
-        MyBase.OnMouseDown(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
-        If Movable AndAlso e.Button = MouseButtons.Left AndAlso FindForm() IsNot Nothing Then
-            FindForm().Location += New Size(e.X - DragStart.X, e.Y - DragStart.Y)
-        End If
-        MyBase.OnMouseMove(e)
-    End Sub
-End Class
-
-''' <summary>
 ''' Base of a themed control: colours by name, the mouse State, and the drawing helpers on G.
 ''' </summary>
 Public MustInherit Class ThemeControl152
@@ -224,5 +150,33 @@ Public MustInherit Class ThemeControl152
 
     Protected Sub DrawBorders(ByVal p As Pen, Optional ByVal offset As Integer = 0)
         G.DrawRectangle(p, offset, offset, Width - offset * 2 - 1, Height - offset * 2 - 1)
+    End Sub
+End Class
+
+''' <summary>
+''' Base of a themed container (the window frame): a themed control that hosts child controls and
+''' drags its form when Movable.
+''' </summary>
+Public MustInherit Class ThemeContainer152
+    Inherits ThemeControl152
+
+    Private DragStart As Point
+
+    Public Property Movable As Boolean = True
+    Public Property Sizable As Boolean = True
+    Public Property SmartBounds As Boolean = True
+    Public Property BorderStyle As FormBorderStyle = FormBorderStyle.None
+    Public Property TransparencyKey As Color = Color.Fuchsia
+
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        DragStart = e.Location
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+        If Movable AndAlso e.Button = MouseButtons.Left AndAlso FindForm() IsNot Nothing Then
+            FindForm().Location += New Size(e.X - DragStart.X, e.Y - DragStart.Y)
+        End If
+        MyBase.OnMouseMove(e)
     End Sub
 End Class

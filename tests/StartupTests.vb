@@ -1,5 +1,4 @@
 Imports System.IO
-Imports Microsoft.Win32
 Imports Start_up
 Imports Xunit
 
@@ -9,8 +8,6 @@ Imports Xunit
 Public Class StartupTests
 
     Public Sub New()
-        ' The .BFK icon is registered, as on a copy that has run once.
-        Registry.SetValue("HKEY_CLASSES_ROOT\.BFK\DefaultIcon", "", "BasicData.ico,0")
         RemoveData()
         File.Delete(BasicStartup.XmlDataBackup)
     End Sub

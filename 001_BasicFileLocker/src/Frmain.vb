@@ -12,7 +12,9 @@ Public Class Frmain
 
     Private Sub Frmain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         TrayIcon.Visible = False
-        Application.Exit()
+        ' Under Mono, Application.Exit closes the forms again without a guard, so a close that Exit
+        ' started must not call it once more.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
     Private Async Sub Frmain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
