@@ -221,8 +221,6 @@ Module BasicTask
     Public Pwd As String
     Public PwdConfirmed As String
 
-
-
     ''' <summary>
     ''' Inverse of Base64Encode for UTF-8 text; input that is not valid Base64 throws
     ''' FormatException.

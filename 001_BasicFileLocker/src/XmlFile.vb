@@ -7,7 +7,8 @@ Imports System.Net
 Imports System.Reflection
 Module XmlFile
     ''' <summary>
-    ''' Windows accepts mixed slashes and ignores case, so this points into DataFolder.
+    ''' Windows accepts mixed slashes and ignores case, so this points into the Data folder beside the
+    ''' program.
     ''' </summary>
     Public Cfilepath As String = Application.StartupPath & "/Data/Basicsmtpconfig.Xml"
     Private Structure SHFILEINFO
