@@ -43,10 +43,10 @@ Public Class LockerTests
     End Sub
 
     <Fact>
-    Public Sub LockThenUnlock_RoundTripsTheFileAndKeepsItUnderAWrongPassword()
+    Public Sub LockWithNoDataFileThenUnlock_RoundTripsTheFileAndKeepsItUnderAWrongPassword()
         RemoveData()
+        Directory.CreateDirectory(BasicTask.DataFolder)
         Locker()
-        XmlFile.LoadXmlData()
         Dim plain As String = Path.Combine(Folder, "notes.txt")
         Dim content As Byte() = Text.Encoding.UTF8.GetBytes("a secret note")
         File.WriteAllBytes(plain, content)

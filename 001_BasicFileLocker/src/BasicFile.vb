@@ -19,7 +19,8 @@ Module BasicFile
 
     ''' <summary>
     ''' Decrypts the .BFK back to its original name and extension, removes it and its entry, and
-    ''' returns the path of the plain file; Nothing for a wrong password or a damaged file.
+    ''' returns the path of the plain file; Nothing for a wrong password or a damaged file. The entry
+    ''' leaves the list on screen on the window's own thread, as this runs on a pool thread.
     ''' </summary>
     Public Function unpotectWhole_file(ByVal lockedPath As String, ByVal password As String) As String
         Try
@@ -28,7 +29,8 @@ Module BasicFile
             Dim filePath As String = Path.ChangeExtension(lockedPath, XmlFile.GetInfofromxml(lockedPath, "Extension"))
             File.WriteAllBytes(filePath, plain)
             File.Delete(lockedPath)
-            XmlFile.RemoveEntry(lockedPath)
+            Dim shown As Form = Application.OpenForms("Frmain")
+            If shown Is Nothing Then XmlFile.RemoveEntry(lockedPath) Else shown.Invoke(Sub() XmlFile.RemoveEntry(lockedPath))
             Return filePath
         Catch ex As Exception
             Return Nothing

@@ -90,6 +90,7 @@ Module XmlFile
         Return base64
     End Function
     Public Sub AddEntry(CryptedFilePath As String, IconData As String, CryptedPassword As String, FileExtension As String)
+        If Not File.Exists(XmlDataFile) Then File.WriteAllText(XmlDataFile, My.Resources.Data)
         Dim xmlDoc As New XmlDocument
         xmlDoc.Load(XmlDataFile)
         Dim xmlnodeE As XmlElement
