@@ -86,6 +86,25 @@ Public Class LockerTests
     End Sub
 
     <Fact>
+    Public Sub ConfirmEmail_StoresTheAddress_AndTheNextStartShowsItConfirmed()
+        RemoveData()
+        Dim form As Frmain = Locker()
+        form.Txtmail.Text = "user@example.com"
+        Click(form.BtnConfirm)
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        Do While BasicRegistry.GetKeyvalue("BasicMailData") Is Nothing AndAlso waited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+        Loop
+        Assert.Equal("user@example.com", PwdCrypter.CryptPwd(BasicRegistry.GetKeyvalue("BasicMailData")))
+
+        form.Txtmail.Text = ""
+        BasicTask.BasicLoad()
+        Assert.Equal("user@example.com", form.Txtmail.Text)
+        Assert.Equal("Email is confirmed", form.BasicInfo2.Text)
+        RemoveData()
+    End Sub
+
+    <Fact>
     Public Sub BasicTimer_StartStopsOnASecondCall_PauseResumes()
         Dim watch As New BasicTimer
         watch.StartRecording()

@@ -36,12 +36,15 @@ Module TestHost
     End Sub
 
     ''' <summary>
-    ''' Presses the left mouse button on the control and releases it, through its window messages.
+    ''' Presses the left mouse button on the control and releases it, through its window messages;
+    ''' a control on no form is put on one first.
     ''' </summary>
     Public Sub Click(ByVal target As Control)
-        Dim host As New Form
-        host.Controls.Add(target)
-        host.CreateControl()
+        If target.Parent Is Nothing Then
+            Dim host As New Form
+            host.Controls.Add(target)
+            host.CreateControl()
+        End If
         target.CreateControl()
         Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each msg As Integer In {&H201, &H202}

@@ -180,6 +180,7 @@ Public Class Frmain
 
         BasicWait2.Stop()
         BasicInfo2.Text = "Your Email has been confirmed"
+        BasicRegistry.CreateKey("BasicMailData", Basic.BasicHelper.PwdCrypter.CryptPwd(Txtmail.Text), Microsoft.Win32.RegistryValueKind.String)
         Await Task.Delay(3000)
         BasicInfo2.Text = "..."
 
