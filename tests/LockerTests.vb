@@ -35,8 +35,10 @@ Public Class LockerTests
         File.WriteAllText(present, "")
         WriteData(present, Path.Combine(Folder, "gone.BFK"))
         Dim form As Frmain = Locker()
+        ' An entry with no icon, as AddEntry takes it, is listed too.
+        XmlFile.AddEntry(Path.Combine(Folder, "noicon.BFK"), "", "", ".txt")
         XmlFile.LoadXmlData()
-        Assert.Equal({"present.BFK", "gone.BFK"}, form.Lstfiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"present.BFK", "gone.BFK", "noicon.BFK"}, form.Lstfiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Assert.NotEqual(Color.Red, form.Lstfiles.Items(0).ForeColor)
         Assert.Equal(Color.Red, form.Lstfiles.Items(1).ForeColor)
         RemoveData()
@@ -72,13 +74,16 @@ Public Class LockerTests
 
     <Fact>
     Public Sub RemoveEntry_AndClearList_EmptyTheList()
-        WriteData(Path.Combine(Folder, "a.BFK"), Path.Combine(Folder, "b.BFK"))
+        ' The same name in another folder stays listed.
+        Dim other As String = Path.Combine(Folder, "sub", "a.BFK")
+        WriteData(Path.Combine(Folder, "a.BFK"), Path.Combine(Folder, "b.BFK"), other)
         Dim form As Frmain = Locker()
         XmlFile.LoadXmlData()
         XmlFile.RemoveEntry(Path.Combine(Folder, "a.BFK"))
-        Assert.Equal(1, XmlFile.CountEntry())
+        Assert.Equal(2, XmlFile.CountEntry())
         Assert.False(XmlFile.CheckExistence(Path.Combine(Folder, "a.BFK")))
-        Assert.Equal({"b.BFK"}, form.Lstfiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"b.BFK", "a.BFK"}, form.Lstfiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal(other, form.Lstfiles.Items(1).ToolTipText)
 
         BasicTask.ClearList()
         Assert.False(File.Exists(DataFile))

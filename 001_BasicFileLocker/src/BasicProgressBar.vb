@@ -58,19 +58,21 @@ Class BasicProgressBar
 
         ' Everything is composed on an offscreen bitmap and copied to the screen with one
         ' DrawImage.
-        Dim P As New Bitmap(Width, Height)
-        With Graphics.FromImage(P)
+        Using P As New Bitmap(Width, Height), PG As Graphics = Graphics.FromImage(P)
+        With PG
             .SmoothingMode = SmoothingMode.HighQuality
             ' "/" divides as Double. For example, Value 50, Maximum 100 and Width 274 give 137.
-            ' With Maximum 0 the quotient is not finite, and the conversion to Integer throws.
-            Dim ChWidth As Integer = (Me._Value / Me._Maximum) * Width
+            ' With Maximum 0 no bar is drawn.
+            Dim ChWidth As Integer = If(Me._Maximum = 0, 0, (Me._Value / Me._Maximum) * Width)
 
             .Clear(BackColor)
 
             Dim WhiteBrush As New SolidBrush(Color.White)
 
             ' Background
-            .FillRectangle(New SolidBrush(Color.FromArgb(56, 54, 53)), New Rectangle(0, 0, Width - 1, Height - 1))
+            Using BackBrush As New SolidBrush(Color.FromArgb(56, 54, 53))
+                .FillRectangle(BackBrush, New Rectangle(0, 0, Width - 1, Height - 1))
+            End Using
 
             ' Vertical overlay: faint white at the top, darkening toward 80% of the height, then
             ' lightening again at the bottom.
@@ -90,13 +92,15 @@ Class BasicProgressBar
             If ChWidth <> 0 AndAlso ChWidth > 3 Then
                 ' The bar spans x = 2 to ChWidth - 1, inside the 1 px border. A ChWidth of 3 or
                 ' less would give no positive width.
-                .FillRectangle(New LinearGradientBrush(New Rectangle(2, 2, ChWidth - 3, Height - 4), Color.FromArgb(114, 203, 232), Color.FromArgb(58, 118, 188), 90.0F), New Rectangle(2, 2, ChWidth - 3, Height - 4))
+                Using BarBrush As New LinearGradientBrush(New Rectangle(2, 2, ChWidth - 3, Height - 4), Color.FromArgb(114, 203, 232), Color.FromArgb(58, 118, 188), 90.0F)
+                    .FillRectangle(BarBrush, New Rectangle(2, 2, ChWidth - 3, Height - 4))
+                End Using
             End If
 
-            e.Graphics.DrawImage(P.Clone, 0, 0)
-            .Dispose()
+            WhiteBrush.Dispose()
+            e.Graphics.DrawImage(P, 0, 0)
         End With
-        P.Dispose()
+        End Using
 
     End Sub
 

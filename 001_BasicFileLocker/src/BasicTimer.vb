@@ -39,7 +39,7 @@ Class BasicTimer
                                             SW.Elapsed.Hours, _
                                             SW.Elapsed.Minutes, _
                                             SW.Elapsed.Seconds, _
-                                            SW.Elapsed.Milliseconds / 10)
+                                            SW.Elapsed.Milliseconds \ 10)
             Refresh()
         End If
 

@@ -42,7 +42,7 @@ Module XmlFile
             For i As Integer = 0 To rootNode.ChildNodes.Count - 1
                 Cryptedfile = rootNode.SelectNodes(rootNode.ChildNodes(i).Name).Item(0).SelectNodes("FilePath").Item(0).InnerText
                 Dim IconData As String = rootNode.SelectNodes(rootNode.ChildNodes(i).Name).Item(0).SelectNodes("Icon").Item(0).InnerText
-                Dim Icon__ As Image = Image.FromStream(New IO.MemoryStream(Convert.FromBase64String(IconData)))
+                Dim Icon__ As Image = If(String.IsNullOrWhiteSpace(IconData), My.Resources.Red, Image.FromStream(New IO.MemoryStream(Convert.FromBase64String(IconData))))
                 With Frmain
                     If Not File.Exists(Cryptedfile) Then
                         .ImageList1.Images.Add(CombineImages(Icon__, My.Resources.Red))
@@ -148,9 +148,8 @@ Module XmlFile
                     ddf = New List(Of ListView.ListViewItemCollection)
                     ddf.Add(Frmain.Lstfiles.Items)
                     Dim CurrentListview As List(Of ListView.ListViewItemCollection) = ddf
-                    Dim fileName As String = Path.GetFileName(File_)
                     For Each j As ListViewItem In CurrentListview(0)
-                        If j.Text.Equals(fileName, StringComparison.CurrentCultureIgnoreCase) Then
+                        If j.ToolTipText.Equals(File_, StringComparison.CurrentCultureIgnoreCase) Then
                             If CurrentListview.Count > 0 Then
                                 Frmain.Lstfiles.Items.Remove(j)
                             End If
@@ -204,7 +203,7 @@ Module XmlFile
         Await Task.Run(Sub()
                            Try
                                Using Client As New WebClient
-                                   _data = Client.DownloadString("http://updates.example/Update/BasicFileLocker/Update.xml")
+                                   _data = Client.DownloadString("https://updates.example/Update/BasicFileLocker/Update.xml")
                                    Dim doc As New XmlDocument
                                    doc.LoadXml(_data)
                                    Dim NODE = doc.SelectSingleNode("Update")
