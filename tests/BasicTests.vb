@@ -71,6 +71,8 @@ Public Class BasicTests
     Public Sub GetExtensionType_ReadsTheRiffFormType()
         Assert.Equal(".wav", ExtensionType.GetExtensionType(Header(Ascii("RIFF$...WAVEfmt "))).Single().ToString().ToLower())
         Assert.Equal(".avi", ExtensionType.GetExtensionType(Header(Ascii("RIFF$...AVI LIST"))).Single().ToString().ToLower())
+        ' A RIFF form type that has no MIME type names nothing.
+        Assert.Empty(ExtensionType.GetExtensionType(Header(Ascii("RIFF$...WEBPVP8 "))))
     End Sub
 
     <Fact>

@@ -31,12 +31,15 @@ Public Class BasicCheckBox
         G.Clear(BG)
         G.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         G.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-        G.FillRectangle(New SolidBrush(Color.Black), 0, 0, 16, 16)
-        Dim B As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(New Rectangle(2, 2, 12, 12), Edge, BG, 90.0F)
-        G.FillRectangle(B, New Rectangle(1, 1, 14, 14))
+        G.FillRectangle(Brushes.Black, 0, 0, 16, 16)
+        Using B As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(New Rectangle(2, 2, 12, 12), Edge, BG, 90.0F)
+            G.FillRectangle(B, New Rectangle(1, 1, 14, 14))
+        End Using
 
         If _Checked = True Then
-            G.FillRectangle(New SolidBrush(G1), New Rectangle(4, 4, 8, 8))
+            Using CheckBrush As New SolidBrush(G1)
+                G.FillRectangle(CheckBrush, New Rectangle(4, 4, 8, 8))
+            End Using
         End If
 
         ' The white pass lands on the black one at the same spot, so only white shows. x = 18

@@ -75,6 +75,7 @@ Public Class BasicControl
         SetSize()
         DrawGradient(Color.FromArgb(95, 92, 90), C3, ClientRectangle, 90S)
 
+        B1.Dispose()
         If MyBase.State = MouseState.Over Then
             B1 = New SolidBrush(Color.FromArgb(249, 75, 79))
         Else

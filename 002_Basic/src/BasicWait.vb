@@ -89,7 +89,9 @@ Public Class BasicWait
         Dim G As Graphics = e.Graphics
         G.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         G.Clear(Color.FromArgb(56, 54, 53))
-        G.FillEllipse(New SolidBrush(color_), recX(id))
+        Using B As New SolidBrush(color_)
+            G.FillEllipse(B, recX(id))
+        End Using
 
     End Sub
 End Class

@@ -218,7 +218,8 @@ Public Class ExtensionType
             result.Add(".OTF")
 
         ElseIf (file.Take(4).SequenceEqual(WAV_AVI)) Then
-            result.Add("." & (ExtractExtension(file.ToArray).Split("/"c))(1))
+            Dim mime As String = ExtractExtension(file.ToArray)
+            If mime <> "" Then result.Add("." & (mime.Split("/"c))(1))
 
         ElseIf (file.Take(4).SequenceEqual(AVI_)) Then
             result.Add(".AVI")
