@@ -163,7 +163,7 @@ Check1:
         Dim BasicFileState As FileStatus = FileStatus.FileHashOK
 
         Dim mFileState As Task(Of FileStatus) = StartTask(Of FileStatus)(Function()
-                                                                            ProtectedtFileIcon(mIconPath, 0)
+                                                                            If Not IsNothing(mIconPath) Then ProtectedtFileIcon(mIconPath, 0)
                                                                             CloseDirectory(TryLogin, IntPtr.Zero)
 
                                                                             ' Order matters here. A hash failure set below
@@ -289,6 +289,7 @@ Check1:
                 Catch ex As Exception
                     Application.Exit()
                 End Try
+                Exit Sub
             End If
 
             If File.Exists(iconFilePath) Then
