@@ -27,14 +27,14 @@ Public Class BasicLogo
             .SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             .Clear(Color.FromArgb(56, 54, 53))
             Using Img As Image = My.Resources.favicon
-            ' The thumbnail is Height pixels square, so the image scales with the control's
-            ' height.
-            Using Thumb As Image = Img.GetThumbnailImage(Height, Height, Nothing, IntPtr.Zero)
-            e.Graphics.DrawImage(Thumb, New Rectangle(0, 0, Thumb.Size.Width - 1, Thumb.Size.Height - 1))
-            ' Text starts 3 px right of the image, with its top 22 px above the thumbnail's bottom
-            ' edge. At the default 40 px height that is y = 18.
-            .DrawString(Text, Font, Brushes.White, New Point(Thumb.Size.Width + 3, Thumb.Width - 22))
-            End Using
+                ' The thumbnail is Height pixels square, so the image scales with the control's
+                ' height.
+                Using Thumb As Image = Img.GetThumbnailImage(Height, Height, Nothing, IntPtr.Zero)
+                    e.Graphics.DrawImage(Thumb, New Rectangle(0, 0, Thumb.Size.Width - 1, Thumb.Size.Height - 1))
+                    ' Text starts 3 px right of the image, with its top 22 px above the thumbnail's bottom
+                    ' edge. At the default 40 px height that is y = 18.
+                    .DrawString(Text, Font, Brushes.White, New Point(Thumb.Size.Width + 3, Thumb.Width - 22))
+                End Using
             End Using
         End With
     End Sub
