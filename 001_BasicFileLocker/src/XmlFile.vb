@@ -42,12 +42,12 @@ Module XmlFile
             For i As Integer = 0 To rootNode.ChildNodes.Count - 1
                 Cryptedfile = rootNode.SelectNodes(rootNode.ChildNodes(i).Name).Item(0).SelectNodes("FilePath").Item(0).InnerText
                 Dim IconData As String = rootNode.SelectNodes(rootNode.ChildNodes(i).Name).Item(0).SelectNodes("Icon").Item(0).InnerText
-                Dim Icon__ As Image = If(String.IsNullOrWhiteSpace(IconData), My.Resources.Red, Image.FromStream(New IO.MemoryStream(Convert.FromBase64String(IconData))))
+                Dim fileIcon As Image = If(String.IsNullOrWhiteSpace(IconData), My.Resources.Red, Image.FromStream(New IO.MemoryStream(Convert.FromBase64String(IconData))))
                 With Frmain
                     If Not File.Exists(Cryptedfile) Then
-                        .ImageList1.Images.Add(CombineImages(Icon__, My.Resources.Red))
+                        .ImageList1.Images.Add(CombineImages(fileIcon, My.Resources.Red))
                     Else
-                        .ImageList1.Images.Add(Icon__)
+                        .ImageList1.Images.Add(fileIcon)
                     End If
                     .Lstfiles.Items.Add(Path.GetFileName(Cryptedfile), .ImageList1.Images.Count - 1)
                     .Lstfiles.Items(.Lstfiles.Items.Count - 1).ToolTipText = Cryptedfile
@@ -70,24 +70,19 @@ Module XmlFile
         Return Str
     End Function
     Public Function GetBinary(ByVal image As Bitmap) As Byte()
-        Using Connection As New IO.MemoryStream
-            image.Save(Connection, System.Drawing.Imaging.ImageFormat.Png)
-            Return Connection.ToArray
+        Using stream As New IO.MemoryStream
+            image.Save(stream, System.Drawing.Imaging.ImageFormat.Png)
+            Return stream.ToArray
         End Using
     End Function
     Public Function ImageToBase64(ByVal image_ As Image) As String
-        Using _ms As MemoryStream = New MemoryStream()
-            Dim base64 As String
-            image_.Save(_ms, System.Drawing.Imaging.ImageFormat.Png)
-            Dim _bytes As Byte() = _ms.ToArray()
-            base64 = Convert.ToBase64String(_bytes)
-            _ms.Close()
-            Return base64
+        Using stream As New MemoryStream()
+            image_.Save(stream, System.Drawing.Imaging.ImageFormat.Png)
+            Return Convert.ToBase64String(stream.ToArray())
         End Using
     End Function
     Public Function IconToBase64(imageArray As Byte()) As String
-        Dim base64 As String = Convert.ToBase64String(imageArray)
-        Return base64
+        Return Convert.ToBase64String(imageArray)
     End Function
     Public Sub AddEntry(CryptedFilePath As String, IconData As String, CryptedPassword As String, FileExtension As String)
         If Not File.Exists(XmlDataFile) Then File.WriteAllText(XmlDataFile, My.Resources.Data)
@@ -102,29 +97,29 @@ Module XmlFile
         Loop While xmlNodel.Count > 0
         xmlnodeE.InnerText = ""
         xmlDoc.DocumentElement.AppendChild(xmlnodeE)
-        Dim cready As XmlElement = xmlDoc.CreateElement("FilePath")
-        cready.InnerText = CryptedFilePath
-        xmlnodeE.AppendChild(cready)
-        Dim lastbtn As XmlElement = xmlDoc.CreateElement("Icon")
-        lastbtn.InnerText = IconData
-        xmlnodeE.AppendChild(lastbtn)
-        Dim cvcfo As XmlElement = xmlDoc.CreateElement("PassData")
-        cvcfo.InnerText = CryptedPassword
-        xmlnodeE.AppendChild(cvcfo)
-        Dim cod As XmlElement = xmlDoc.CreateElement("Extension")
-        cod.InnerText = FileExtension
-        xmlnodeE.AppendChild(cod)
-        Dim Icon__ As Image
+        Dim filePathNode As XmlElement = xmlDoc.CreateElement("FilePath")
+        filePathNode.InnerText = CryptedFilePath
+        xmlnodeE.AppendChild(filePathNode)
+        Dim iconNode As XmlElement = xmlDoc.CreateElement("Icon")
+        iconNode.InnerText = IconData
+        xmlnodeE.AppendChild(iconNode)
+        Dim passDataNode As XmlElement = xmlDoc.CreateElement("PassData")
+        passDataNode.InnerText = CryptedPassword
+        xmlnodeE.AppendChild(passDataNode)
+        Dim extensionNode As XmlElement = xmlDoc.CreateElement("Extension")
+        extensionNode.InnerText = FileExtension
+        xmlnodeE.AppendChild(extensionNode)
+        Dim fileIcon As Image
         If Not String.IsNullOrWhiteSpace(IconData) Then
-            Icon__ = Image.FromStream(New IO.MemoryStream(Convert.FromBase64String(IconData)))
+            fileIcon = Image.FromStream(New IO.MemoryStream(Convert.FromBase64String(IconData)))
         Else
-            Icon__ = My.Resources.Red
+            fileIcon = My.Resources.Red
         End If
         With Frmain
             If Not File.Exists(CryptedFilePath) Then
-                .ImageList1.Images.Add(CombineImages(Icon__, My.Resources.Red))
+                .ImageList1.Images.Add(CombineImages(fileIcon, My.Resources.Red))
             Else
-                .ImageList1.Images.Add(Icon__)
+                .ImageList1.Images.Add(fileIcon)
             End If
             .Lstfiles.Items.Add(Path.GetFileName(CryptedFilePath), .ImageList1.Images.Count - 1)
             .Lstfiles.Items(.Lstfiles.Items.Count - 1).ToolTipText = CryptedFilePath
@@ -134,7 +129,7 @@ Module XmlFile
         End With
         xmlDoc.Save(XmlDataFile)
     End Sub
-    Public Sub RemoveEntry(ByVal File_ As String)
+    Public Sub RemoveEntry(ByVal filePath As String)
         If File.Exists(XmlDataFile) Then
             Dim xmlDoc As New XmlDocument
             xmlDoc.Load(XmlDataFile)
@@ -142,17 +137,11 @@ Module XmlFile
             Dim filePathNodes As XmlNodeList
             For i As Integer = 0 To rootNode.ChildNodes.Count - 1
                 filePathNodes = xmlDoc.GetElementsByTagName("FilePath")
-                If filePathNodes IsNot Nothing AndAlso filePathNodes(i).InnerText = File_ Then
+                If filePathNodes IsNot Nothing AndAlso filePathNodes(i).InnerText = filePath Then
                     rootNode.RemoveChild(rootNode.ChildNodes(i))
-                    Dim ddf As List(Of ListView.ListViewItemCollection)
-                    ddf = New List(Of ListView.ListViewItemCollection)
-                    ddf.Add(Frmain.Lstfiles.Items)
-                    Dim CurrentListview As List(Of ListView.ListViewItemCollection) = ddf
-                    For Each j As ListViewItem In CurrentListview(0)
-                        If j.ToolTipText.Equals(File_, StringComparison.CurrentCultureIgnoreCase) Then
-                            If CurrentListview.Count > 0 Then
-                                Frmain.Lstfiles.Items.Remove(j)
-                            End If
+                    For Each item As ListViewItem In Frmain.Lstfiles.Items
+                        If item.ToolTipText.Equals(filePath, StringComparison.CurrentCultureIgnoreCase) Then
+                            Frmain.Lstfiles.Items.Remove(item)
                         End If
                     Next
                     Exit For
@@ -183,14 +172,14 @@ Module XmlFile
     ''' <summary>
     ''' Whether the file, plain or locked, is already in the list.
     ''' </summary>
-    Public Function CheckExistence(ByVal File_ As String) As Boolean
-        Return File.Exists(XmlDataFile) AndAlso GetInfofromxml(Path.ChangeExtension(File_, ".BFK"), "FilePath") <> ""
+    Public Function CheckExistence(ByVal filePath As String) As Boolean
+        Return File.Exists(XmlDataFile) AndAlso GetInfofromxml(Path.ChangeExtension(filePath, ".BFK"), "FilePath") <> ""
     End Function
     Public Function CheckFileList(xmlfile As String) As Boolean
         If Not File.Exists(xmlfile) Then Return False
-        Dim xmlFile_ As New XmlDocument
-        xmlFile_.Load(xmlfile)
-        Dim rootNode = xmlFile_.SelectSingleNode("/BasicData")
+        Dim xmlDoc As New XmlDocument
+        xmlDoc.Load(xmlfile)
+        Dim rootNode = xmlDoc.SelectSingleNode("/BasicData")
         If rootNode.ChildNodes.Count > 0 Then
             Return True
         Else
