@@ -148,8 +148,7 @@ Module BasicTask
             GetRandom.GetBytes(RandomBytes)
             ' The mod keeps the index within chars for any 32-bit random value.
             Dim intRandom As Integer = CInt(BitConverter.ToUInt32(RandomBytes, 0) Mod CUInt(chars.Length))
-            Dim RandomChars As Char = chars(intRandom)
-            pass.Append(RandomChars)
+            pass.Append(chars(intRandom))
         Next
         GetRandom.Dispose()
         Return pass.ToString
@@ -207,15 +206,15 @@ Module BasicTask
         Next
     End Sub
 
-    ''' <summary>
-    ''' Both arrays declare an upper bound of 14, so each holds 15 colours, indices 0 to 14.
-    ''' </summary>
     Public Acceptedlicense As Boolean
     Public DllMD5 As String
     Public IsUpdate As Boolean
 
     Public MyClipboard As String
     Public MydragDropCopyMode As Boolean
+    ''' <summary>
+    ''' Both arrays declare an upper bound of 14, so each holds 15 colours, indices 0 to 14.
+    ''' </summary>
     Public MyBackColor(14) As Color
     Public MyForeColor(14) As Color
     Public Pwd As String
@@ -334,8 +333,7 @@ Module BasicTask
         End If
 
         If SearchUpdate = True Then
-            Dim Serverversion As New List(Of String)
-            Serverversion = Await XmlFile.CheckUpdate()
+            Dim Serverversion As List(Of String) = Await XmlFile.CheckUpdate()
             If Not IsNothing(Serverversion) Then
                 If Serverversion.Count > 0 Then
                     ' Indexes 0 to 4 are read, so a non-empty reply must carry at least five
@@ -480,11 +478,10 @@ Module BasicTask
         Dim strReturnGigas As String
 
 
-        Dim dirSource As String = myPath
         Dim FileContent As IO.FileInfo
 
         ' A missing file throws here rather than returning a size.
-        FileContent = My.Computer.FileSystem.GetFileInfo(dirSource)
+        FileContent = My.Computer.FileSystem.GetFileInfo(myPath)
 
         bytes = FileContent.Length + 1
 
@@ -497,24 +494,24 @@ Module BasicTask
         strReturnMegas = String.Format("{0:n2}", megabytes)
         strReturnGigas = String.Format("{0:n2}", gigabytes)
 
-        Dim etfsdline As String
+        Dim sizeText As String
 
         Select Case bytes
             Case Is < 1024
-                etfsdline = strReturnBytes & " Bytes"
+                sizeText = strReturnBytes & " Bytes"
 
             Case 1024 To 1048575 ' 1kb to 1023kb
-                etfsdline = strReturnKylos & " KB"
+                sizeText = strReturnKylos & " KB"
 
             Case 1048576 To 1073741823 ' 1mb to 1023MB
-                etfsdline = strReturnMegas & " MB"
+                sizeText = strReturnMegas & " MB"
 
 
             Case Else
-                etfsdline = strReturnGigas & " GB"
+                sizeText = strReturnGigas & " GB"
         End Select
 
-        Return etfsdline
+        Return sizeText
 
     End Function
 #End Region
@@ -531,7 +528,6 @@ Module BasicTask
     Public Sub SetBackup()
         Dim startDate As String
         Dim createDate As String
-        Dim info As String
         With Frmain
             ' These folder names are relative, so they resolve against the current directory, not
             ' the startup path.
@@ -541,8 +537,7 @@ Module BasicTask
                     ' Each file overwrites the label, so the date shown is that of the last file
                     ' enumerated.
                     createDate = File.GetCreationTime(singfile).ToString("dd.MM.yyyy")
-                    info = createDate
-                    BasicStatutes2(BasicInformation.File1, info)
+                    BasicStatutes2(BasicInformation.File1, createDate)
                 Next
             Else
                 BasicStatutes2(BasicInformation.File1, "Not available")
@@ -552,9 +547,8 @@ Module BasicTask
                 For Each singfile As String In Directory.GetFiles("Temp_Backup", "*", IO.SearchOption.AllDirectories)
 
                     createDate = File.GetCreationTime(singfile).ToString("dd.MM.yyyy")
-                    info = createDate
 
-                    .BasicInfo5.Text = info
+                    .BasicInfo5.Text = createDate
                 Next
                 ' An existing but empty folder still turns the label green and leaves its text
                 ' unchanged.
