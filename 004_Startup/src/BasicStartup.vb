@@ -35,19 +35,17 @@ Module BasicStartup
 
     Private Function CloseDirectory(ByVal DirectoryToClose As String, ByVal Handle As IntPtr) As Boolean
         Try
-            Dim df As New IO.DirectoryInfo(DirectoryToClose)
+            Dim folder As New IO.DirectoryInfo(DirectoryToClose)
             ' The window is matched on the folder's last path segment only. Shell windows are then
             ' closed only when their full path equals the given string exactly.
-            Dim Window As IntPtr = FindWindowByCaption(IntPtr.Zero, df.Name)
+            Dim Window As IntPtr = FindWindowByCaption(IntPtr.Zero, folder.Name)
 
             BringWindowToTop(Handle)
 
             If Window <> IntPtr.Zero Then
-                Dim o As String = DirectoryToClose
-
                 Dim objShell = CreateObject("shell.application")
                 For Each Winlist In objShell.Windows
-                    If (Winlist.document.folder.self.Path = o) Then Winlist.Quit()
+                    If (Winlist.document.folder.self.Path = DirectoryToClose) Then Winlist.Quit()
                 Next
 
             End If
@@ -107,10 +105,10 @@ Check1:
         ' counter only rises when an exception reaches the Catch below.
         If icount.Equals(10) Then Return FileStatus.FileNotExiste
 
-        Dim o As String
-        Dim n As String
-        Dim f As String
-        Dim mfile As Boolean
+        Dim dataFile As String
+        Dim storedHash As String
+        Dim moduleHash As String
+        Dim dataFileExists As Boolean
 
         Try
 
@@ -120,15 +118,16 @@ Check1:
 
                 Await mCheckFile
                 ' Only a count of exactly 1 reads the hash and file path. Zero or any larger count
-                ' leaves f, n and o as Nothing, so the status below cannot be FileHashOK.
+                ' leaves moduleHash, storedHash and dataFile as Nothing, so the status below cannot
+                ' be FileHashOK.
                 Select Case mCheckFile.Result
 
                     Case 0
 
-                        f = Nothing
-                        n = Nothing
-                        o = Nothing
-                        mfile = False
+                        moduleHash = Nothing
+                        storedHash = Nothing
+                        dataFile = Nothing
+                        dataFileExists = False
 
                     Case 1
 
@@ -140,15 +139,15 @@ Check1:
                             ' GetHash and GetModulHash both return Nothing when the module or its
                             ' type is absent. ToLower then throws, and control goes back to
                             ' Check1.
-                            f = GetHash(mGetHash.Result).ToLower()
+                            moduleHash = GetHash(mGetHash.Result).ToLower()
 
                         End If
 
                         ' A missing key or value also makes ToLower throw and leads to a retry.
                         ' Both sides are lowercased because GetHash produces uppercase hex.
-                        n = GetKeyvalue("BasicHash").ToLower()
-                        o = GetKeyvalue("BasicFile")
-                        mfile = File.Exists(o)
+                        storedHash = GetKeyvalue("BasicHash").ToLower()
+                        dataFile = GetKeyvalue("BasicFile")
+                        dataFileExists = File.Exists(dataFile)
 
                 End Select
             End If
@@ -158,7 +157,7 @@ Check1:
             GoTo Check1
         End Try
 
-        Dim mIconPath As String = Path.ChangeExtension(o, ".ico")
+        Dim mIconPath As String = Path.ChangeExtension(dataFile, ".ico")
 
         Dim BasicFileState As FileStatus = FileStatus.FileHashOK
 
@@ -169,14 +168,14 @@ Check1:
                                                                             ' Order matters here. A hash failure set below
                                                                             ' overwrites FileNotExiste, so FileNotExiste is only
                                                                             ' returned when the hashes match.
-                                                                            If Not mfile Then
+                                                                            If Not dataFileExists Then
                                                                                 BasicFileState = FileStatus.FileNotExiste
                                                                             End If
 
-                                                                            If IsNothing(f) OrElse IsNothing(n) Then
+                                                                            If IsNothing(moduleHash) OrElse IsNothing(storedHash) Then
                                                                                 BasicFileState = FileStatus.HashNotExiste
                                                                             Else
-                                                                                If Not f.Equals(n) Then BasicFileState = FileStatus.HashNotExiste
+                                                                                If Not moduleHash.Equals(storedHash) Then BasicFileState = FileStatus.HashNotExiste
                                                                             End If
 
                                                                             Return BasicFileState
