@@ -40,18 +40,18 @@ Public Class BasicWait
     ''' MyAction also becomes the starting index, so it must be 0 to 4 or recX(id) fails on paint.
     ''' Stopping recolours the dot to the background so it disappears.
     ''' </summary>
-    Public Sub srtx(ByVal bl As Boolean, ByVal MyAction As Integer)
+    Public Sub SetRunning(ByVal running As Boolean, ByVal MyAction As Integer)
         action = MyAction
         id = MyAction
-        If bl = False Then
+        If running = False Then
             color_ = Color.FromArgb(56, 54, 53)
         End If
-        Tmr.Enabled = bl
+        Tmr.Enabled = running
         Invalidate()
     End Sub
 
     Public Sub Start()
-        srtx(True, 0)
+        SetRunning(True, 0)
     End Sub
 
     Public Sub [Stop]()
@@ -62,7 +62,7 @@ Public Class BasicWait
     ''' Stops the dots and puts the highlight back on the first one.
     ''' </summary>
     Public Sub clearBuffer()
-        srtx(False, 0)
+        SetRunning(False, 0)
     End Sub
 
     Public Sub New()
