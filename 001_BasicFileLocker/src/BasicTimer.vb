@@ -104,27 +104,27 @@ Class BasicTimer
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         ' 85 logical units span the control width. Eight digit slots of 9 units, starting at x =
         ' 2, need about 74.
-        Dim SS1 As Single = ClientSize.Width / 85
+        Dim scaleFactor As Single = ClientSize.Width / 85
         With e.Graphics
-            .ScaleTransform(SS1, SS1)
+            .ScaleTransform(scaleFactor, scaleFactor)
             DrawNumber(e.Graphics, elapsedTime.ToString(), 2, 1)
         End With
     End Sub
 
     Private Sub DrawNumber(ByVal g As System.Drawing.Graphics, ByVal theNumber As String, ByVal x1 As Single, ByVal y1 As Single)
         With g
-            Dim S2 As Drawing2D.GraphicsState = .Save
+            Dim state As Drawing2D.GraphicsState = .Save
             .TranslateTransform(x1, y1)
 
             For i As Integer = 0 To theNumber.Length - 1
                 DrawDigit(g, theNumber.Substring(i, 1))
                 .TranslateTransform(9, 0)
             Next
-            .Restore(S2)
+            .Restore(state)
         End With
     End Sub
 
-    Private Sub DrawDigit(ByVal g As System.Drawing.Graphics, ByVal theDigitA As String)
+    Private Sub DrawDigit(ByVal g As System.Drawing.Graphics, ByVal digit As String)
         With g
             Using P1 As New Pen(Color.FromArgb(249, 74, 41), 1.6)
                 P1.StartCap = Drawing2D.LineCap.Triangle
@@ -133,9 +133,9 @@ Class BasicTimer
 
                 ' A space leaves its slot blank. "." matches none of the segment lists, so it is
                 ' blank as well.
-                If theDigitA = " " Then
+                If digit = " " Then
                 Else
-                    If theDigitA = ":" Then
+                    If digit = ":" Then
                         ' Colons take no slot: this step back cancels the loop's 9-unit advance,
                         ' and the dots sit at x = 8 of the previous digit's cell.
                         .TranslateTransform(-9, 0)
@@ -148,13 +148,13 @@ Class BasicTimer
 
                         ' x = 1 and x = 6 are the left and right verticals, and y = 1, 6 and 11
                         ' are the top, middle and bottom bars.
-                        If "045689".Contains(theDigitA) Then .DrawLine(P1, New PointF(1, 2), New PointF(1, 5))
-                        If "0268 ".Contains(theDigitA) Then .DrawLine(P1, New PointF(1, 7), New PointF(1, 10))
-                        If "01234789".Contains(theDigitA) Then .DrawLine(P1, New PointF(6, 2), New PointF(6, 5))
-                        If "013456789".Contains(theDigitA) Then .DrawLine(P1, New PointF(6, 7), New PointF(6, 10))
-                        If "02356789".Contains(theDigitA) Then .DrawLine(P1, New PointF(2, 1), New PointF(5, 1))
-                        If "2345689".Contains(theDigitA) Then .DrawLine(P1, New PointF(2, 6), New PointF(5, 6))
-                        If "023568".Contains(theDigitA) Then .DrawLine(P1, New PointF(2, 11), New PointF(5, 11))
+                        If "045689".Contains(digit) Then .DrawLine(P1, New PointF(1, 2), New PointF(1, 5))
+                        If "0268 ".Contains(digit) Then .DrawLine(P1, New PointF(1, 7), New PointF(1, 10))
+                        If "01234789".Contains(digit) Then .DrawLine(P1, New PointF(6, 2), New PointF(6, 5))
+                        If "013456789".Contains(digit) Then .DrawLine(P1, New PointF(6, 7), New PointF(6, 10))
+                        If "02356789".Contains(digit) Then .DrawLine(P1, New PointF(2, 1), New PointF(5, 1))
+                        If "2345689".Contains(digit) Then .DrawLine(P1, New PointF(2, 6), New PointF(5, 6))
+                        If "023568".Contains(digit) Then .DrawLine(P1, New PointF(2, 11), New PointF(5, 11))
 
                     End If
                 End If

@@ -1,6 +1,6 @@
 Public Class Frmain
-    Private panalX As Single
-    Private panalX2 As Single
+    Private tabX As Single
+    Private panelX As Single
 
     Private Sub BasicControl2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BasicControl2.Click
         BasicControl2.FormHandle = Me.Handle
@@ -23,8 +23,8 @@ Public Class Frmain
         BasicTask.BasicRun()
         BasicTask.BasicLoad()
         Await BasicTask.Initialization(Handle)
-        panalX = BasicTab.Left
-        panalX2 = Panel1.Left
+        tabX = BasicTab.Left
+        panelX = Panel1.Left
         SlidePanels()
 
     End Sub
@@ -379,13 +379,13 @@ Public Class Frmain
 
     Sub SlidePanels()
         While True
-            panalX -= 3
-            panalX2 -= 2
+            tabX -= 3
+            panelX -= 2
 
-            BasicTab.Location = New System.Drawing.Point(panalX, BasicTab.Location.Y)
-            Panel1.Location = New System.Drawing.Size(panalX2, Panel1.Location.Y)
+            BasicTab.Location = New System.Drawing.Point(tabX, BasicTab.Location.Y)
+            Panel1.Location = New System.Drawing.Point(panelX, Panel1.Location.Y)
 
-            If panalX <= 0 Then
+            If tabX <= 0 Then
                 Panel1.Visible = False
                 Me.Controls.Remove(Panel1)
                 Exit Sub
