@@ -69,6 +69,12 @@ Public Class LockerTests
         Assert.Equal(content, File.ReadAllBytes(plain))
         Assert.False(File.Exists(locked))
         Assert.Equal(0, XmlFile.CountEntry())
+
+        ' With the list cleared, the .BFK still unlocks to its own name and extension.
+        BasicFile.protectWhole_File(plain, "pa55word")
+        BasicTask.ClearList()
+        Assert.Equal(plain, BasicFile.unpotectWhole_file(locked, "pa55word"))
+        Assert.Equal(content, File.ReadAllBytes(plain))
         RemoveData()
     End Sub
 
